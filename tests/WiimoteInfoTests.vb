@@ -4,6 +4,23 @@
 Public Class WiimoteInfoTests
     Inherits UiTest
 
+    ''' <summary>
+    ''' Calibrates every stick axis to rest at 2048.
+    ''' </summary>
+    Private Shared Sub AtRest()
+        For axis As Integer = 4 To 7
+            GV.AnalogC(axis) = 2048
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Hands the controller's state to the panel as its WiimoteChanged event does.
+    ''' </summary>
+    Private Shared Sub Report(ByVal panel As WiimoteInfo, ByVal wm As Wiimote)
+        panel.UpdateState(New WiimoteChangedEventArgs(wm.WiimoteState))
+        Pump()
+    End Sub
+
     <Fact>
     Public Sub StartShowsTheConnectedControllersReports()
         Console.SetIn(New IO.StringReader("A B" & vbLf & "X ZL" & vbLf))
@@ -19,10 +36,8 @@ Public Class WiimoteInfoTests
         Dim wm As New Wiimote
         Dim panel As WiimoteInfo = ShowPanel(wm)
         GV.LEDs(5) = False
+        AtRest()
         GV.AnalogC(4) = 2000
-        GV.AnalogC(5) = 2048
-        GV.AnalogC(6) = 2048
-        GV.AnalogC(7) = 2048
         With wm.WiimoteState.ButtonState
             ._Home = True
             ._ZR = True
@@ -31,8 +46,7 @@ Public Class WiimoteInfoTests
             ._RightAXV = 1000
             ._BatteryCell = 11
         End With
-        panel.UpdateState(New WiimoteChangedEventArgs(wm.WiimoteState))
-        Pump(Function() panel.clbButtons.GetItemChecked(2))
+        Report(panel, wm)
 
         Assert.Equal({2, 14}, panel.clbButtons.CheckedIndices.Cast(Of Integer)())
         Dim left As PictureBox = Find(Of PictureBox)(panel, "AnalogLeftBox")
@@ -50,10 +64,7 @@ Public Class WiimoteInfoTests
     Public Sub TheSticksStayInTheirBoxesAndTheBatteryRulesHold()
         Dim wm As New Wiimote
         Dim panel As WiimoteInfo = ShowPanel(wm)
-        GV.AnalogC(4) = 2048
-        GV.AnalogC(5) = 2048
-        GV.AnalogC(6) = 2048
-        GV.AnalogC(7) = 2048
+        AtRest()
         With wm.WiimoteState.ButtonState
             ._LeftAXV = 0
             ._LeftAYV = 0
@@ -62,8 +73,7 @@ Public Class WiimoteInfoTests
             ._BatteryCell = 9
         End With
         GV.LEDs(5) = False
-        panel.UpdateState(New WiimoteChangedEventArgs(wm.WiimoteState))
-        Pump()
+        Report(panel, wm)
         Dim left As PictureBox = Find(Of PictureBox)(panel, "AnalogLeftBox")
         Dim right As PictureBox = Find(Of PictureBox)(panel, "AnalogRightBox")
         Assert.Equal(left.Left, Find(Of PictureBox)(panel, "AnlX").Left)
@@ -75,13 +85,11 @@ Public Class WiimoteInfoTests
 
         ' A reading outside 8..12 leaves the colours; LEDs(5) shows all four blue whatever it is.
         wm.WiimoteState.ButtonState._BatteryCell = 5
-        panel.UpdateState(New WiimoteChangedEventArgs(wm.WiimoteState))
-        Pump()
+        Report(panel, wm)
         Assert.Equal(Color.FromArgb(&HFF, &H0, &H0), cells.First().BackColor)
         GV.LEDs(5) = True
         wm.WiimoteState.ButtonState._BatteryCell = 12
-        panel.UpdateState(New WiimoteChangedEventArgs(wm.WiimoteState))
-        Pump()
+        Report(panel, wm)
         Assert.All(cells, Sub(c) Assert.Equal(Color.FromArgb(&H0, &H80, &HFF), c.BackColor))
         GV.LEDs(5) = False
     End Sub
