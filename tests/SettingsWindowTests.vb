@@ -39,6 +39,10 @@ Public Class SettingsWindowTests
         Assert.Equal({255, 255}, {GV.KeysV(3), GV.KeysL(3)})
         Assert.False(window.Visible)
 
+        window.Show()
+        TypeKey(Windows.Forms.Keys.Tab)
+        Assert.Equal({9, 15}, {GV.KeysV(3), GV.KeysL(3)})
+
         GV.KeysV(19) = 53
         window.Show()
         TypeKey(Windows.Forms.Keys.J)
