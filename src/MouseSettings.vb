@@ -2,15 +2,15 @@ Imports WiimoteLib
 
 Public Class MouseSettings
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LeftClickButton.SelectedIndexChanged
+    Private Sub LeftClickButton_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LeftClickButton.SelectedIndexChanged
         GV.MouseLV = LeftClickButton.SelectedIndex
     End Sub
 
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MiddleClickButton.SelectedIndexChanged
+    Private Sub MiddleClickButton_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MiddleClickButton.SelectedIndexChanged
         GV.MouseCV = MiddleClickButton.SelectedIndex
     End Sub
 
-    Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RightClickButton.SelectedIndexChanged
+    Private Sub RightClickButton_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RightClickButton.SelectedIndexChanged
         GV.MouseRV = RightClickButton.SelectedIndex
     End Sub
 
@@ -18,17 +18,17 @@ Public Class MouseSettings
     ''' This must keep the same order as the designer item lists, because indexes into it are stored
     ''' and saved.
     ''' </summary>
-    Private ButtomNames() As String = {"None", "Start", "Select", "Home", "D-Up", "D-Left", "D-Down", "D-Right", "Y", "B", "A", "X", "L", "R", "ZL", "ZR", "LH", "RH"}
+    Private ButtonNames() As String = {"None", "Start", "Select", "Home", "D-Up", "D-Left", "D-Down", "D-Right", "Y", "B", "A", "X", "L", "R", "ZL", "ZR", "LH", "RH"}
 
     Private Sub MouseSettings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' A Text that matches an item selects it, which raises SelectedIndexChanged and stores the
         ' same index back.
-        LeftClickButton.Text = ButtomNames(GV.MouseLV)
-        MiddleClickButton.Text = ButtomNames(GV.MouseCV)
-        RightClickButton.Text = ButtomNames(GV.MouseRV)
+        LeftClickButton.Text = ButtonNames(GV.MouseLV)
+        MiddleClickButton.Text = ButtonNames(GV.MouseCV)
+        RightClickButton.Text = ButtonNames(GV.MouseRV)
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveMouseSettings.Click
+    Private Sub SaveMouseSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveMouseSettings.Click
         Dim sCurrent As String = System.Reflection.Assembly.GetExecutingAssembly().Location
         Dim sParent As String = My.Computer.FileSystem.GetParentPath(sCurrent)
         ' DataStore(1024) gives 1025 bytes. The layout is keys 0-18, key links 19-37, analog
