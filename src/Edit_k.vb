@@ -99,15 +99,15 @@ Public Class Edit_k
         PK.Show()
     End Sub
 
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButtonSettings.Click
+    Private Sub SaveButtonSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButtonSettings.Click
         ' An upper bound of 1024 gives a 1025-byte buffer. Slots not filled below are written as
         ' zero.
         Dim configByte(1024) As Byte
-        Dim ApPaath As String
+        Dim ExePath As String
         Dim ApPath As String
         ' The config file goes in the folder of the running assembly.
-        ApPaath = System.Reflection.Assembly.GetExecutingAssembly().Location
-        ApPath = My.Computer.FileSystem.GetParentPath(ApPaath)
+        ExePath = System.Reflection.Assembly.GetExecutingAssembly().Location
+        ApPath = My.Computer.FileSystem.GetParentPath(ExePath)
         ' File layout: bytes 0..18 hold KeysV and 19..37 hold KeysL, then analog buttons at
         ' 50..57, mouse at 60..62 and dead zones at 70..73. KeysV(19), the pending remap index, is
         ' not saved.
