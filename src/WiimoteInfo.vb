@@ -371,14 +371,14 @@ Public Class WiimoteInfo
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim newChildForm2 As New WiimoteTest.LeftAnalogSettings
-        newChildForm2.Show()
+        Dim newChildForm As New WiimoteTest.LeftAnalogSettings
+        newChildForm.Show()
     End Sub
 
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim newChildForm3 As New WiimoteTest.RightAnalogSettings
-        newChildForm3.Show()
+        Dim newChildForm As New WiimoteTest.RightAnalogSettings
+        newChildForm.Show()
     End Sub
 
 
@@ -392,12 +392,12 @@ Public Class WiimoteInfo
         GV.AnalogCalibrated = False
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfigureMouse.Click
-        Dim newChildForm3 As New WiimoteTest.MouseSettings
-        newChildForm3.Show()
+    Private Sub ConfigureMouse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfigureMouse.Click
+        Dim newChildForm As New WiimoteTest.MouseSettings
+        newChildForm.Show()
     End Sub
 
-    Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
         Dim dir As String = System.Reflection.Assembly.GetExecutingAssembly().Location
         Dim appdir As String = My.Computer.FileSystem.GetParentPath(dir)
@@ -471,8 +471,8 @@ Public Class WiimoteInfo
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim newChildForm3 As New WiimoteTest.LED_Patterns
-        newChildForm3.Show()
+        Dim newChildForm As New WiimoteTest.LED_Patterns
+        newChildForm.Show()
     End Sub
 
 End Class
