@@ -12,25 +12,25 @@ Public Class LED_Patterns
         WiimoteLib.GV.LedMode = 0
         ' WinForms toggles a CheckBox before raising Click, so clicking the already checked box
         ' unchecks it. Setting it back keeps exactly one mode checked.
-        StandardMode.Checked() = True
-        ClockMode.Checked() = False
-        PatternMode.Checked() = False
+        StandardMode.Checked = True
+        ClockMode.Checked = False
+        PatternMode.Checked = False
         ' Only this handler sets RevertLEDs; the clock and pattern handlers leave it unchanged.
         WiimoteLib.GV.RevertLEDs = 1
     End Sub
 
     Private Sub ClockMode_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClockMode.Click
         WiimoteLib.GV.LedMode = 1
-        StandardMode.Checked() = False
-        ClockMode.Checked() = True
-        PatternMode.Checked() = False
+        StandardMode.Checked = False
+        ClockMode.Checked = True
+        PatternMode.Checked = False
     End Sub
 
     Private Sub PatternMode_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PatternMode.Click
         WiimoteLib.GV.LedMode = 2
-        StandardMode.Checked() = False
-        ClockMode.Checked() = False
-        PatternMode.Checked() = True
+        StandardMode.Checked = False
+        ClockMode.Checked = False
+        PatternMode.Checked = True
     End Sub
 
     ''' <summary>
@@ -47,60 +47,60 @@ Public Class LED_Patterns
     ''' </summary>
     Private Sub CheckBox3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.Click
         WiimoteLib.GV.LedClockMode = 0
-        CheckBox3.Checked() = True
-        CheckBox4.Checked() = False
-        CheckBox5.Checked() = False
-        CheckBox6.Checked() = False
-        CheckBox7.Checked() = False
-        CheckBox8.Checked() = False
+        CheckBox3.Checked = True
+        CheckBox4.Checked = False
+        CheckBox5.Checked = False
+        CheckBox6.Checked = False
+        CheckBox7.Checked = False
+        CheckBox8.Checked = False
     End Sub
 
     Private Sub CheckBox4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox4.Click
         WiimoteLib.GV.LedClockMode = 1
-        CheckBox3.Checked() = False
-        CheckBox4.Checked() = True
-        CheckBox5.Checked() = False
-        CheckBox6.Checked() = False
-        CheckBox7.Checked() = False
-        CheckBox8.Checked() = False
+        CheckBox3.Checked = False
+        CheckBox4.Checked = True
+        CheckBox5.Checked = False
+        CheckBox6.Checked = False
+        CheckBox7.Checked = False
+        CheckBox8.Checked = False
     End Sub
 
     Private Sub CheckBox5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox5.Click
         WiimoteLib.GV.LedClockMode = 2
-        CheckBox3.Checked() = False
-        CheckBox4.Checked() = False
-        CheckBox5.Checked() = True
-        CheckBox6.Checked() = False
-        CheckBox7.Checked() = False
-        CheckBox8.Checked() = False
+        CheckBox3.Checked = False
+        CheckBox4.Checked = False
+        CheckBox5.Checked = True
+        CheckBox6.Checked = False
+        CheckBox7.Checked = False
+        CheckBox8.Checked = False
     End Sub
     Private Sub CheckBox6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox6.Click
         WiimoteLib.GV.LedClockMode = 3
-        CheckBox3.Checked() = False
-        CheckBox4.Checked() = False
-        CheckBox5.Checked() = False
-        CheckBox6.Checked() = True
-        CheckBox7.Checked() = False
-        CheckBox8.Checked() = False
+        CheckBox3.Checked = False
+        CheckBox4.Checked = False
+        CheckBox5.Checked = False
+        CheckBox6.Checked = True
+        CheckBox7.Checked = False
+        CheckBox8.Checked = False
     End Sub
 
     Private Sub CheckBox7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox7.Click
         WiimoteLib.GV.LedClockMode = 4
-        CheckBox3.Checked() = False
-        CheckBox4.Checked() = False
-        CheckBox5.Checked() = False
-        CheckBox6.Checked() = False
-        CheckBox7.Checked() = True
-        CheckBox8.Checked() = False
+        CheckBox3.Checked = False
+        CheckBox4.Checked = False
+        CheckBox5.Checked = False
+        CheckBox6.Checked = False
+        CheckBox7.Checked = True
+        CheckBox8.Checked = False
     End Sub
     Private Sub CheckBox8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox8.Click
         WiimoteLib.GV.LedClockMode = 5
-        CheckBox3.Checked() = False
-        CheckBox4.Checked() = False
-        CheckBox5.Checked() = False
-        CheckBox6.Checked() = False
-        CheckBox7.Checked() = False
-        CheckBox8.Checked() = True
+        CheckBox3.Checked = False
+        CheckBox4.Checked = False
+        CheckBox5.Checked = False
+        CheckBox6.Checked = False
+        CheckBox7.Checked = False
+        CheckBox8.Checked = True
     End Sub
 
     ''' <summary>
@@ -109,34 +109,34 @@ Public Class LED_Patterns
     ''' </summary>
     Private Sub CheckBox10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox10.Click
         WiimoteLib.GV.LedPatternMode = 0
-        CheckBox10.Checked() = True
-        CheckBox11.Checked() = False
-        CheckBox2.Checked() = False
-        CheckBox9.Checked() = False
+        CheckBox10.Checked = True
+        CheckBox11.Checked = False
+        CheckBox2.Checked = False
+        CheckBox9.Checked = False
     End Sub
 
     Private Sub CheckBox11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox11.Click
         WiimoteLib.GV.LedPatternMode = 1
-        CheckBox10.Checked() = False
-        CheckBox11.Checked() = True
-        CheckBox2.Checked() = False
-        CheckBox9.Checked() = False
+        CheckBox10.Checked = False
+        CheckBox11.Checked = True
+        CheckBox2.Checked = False
+        CheckBox9.Checked = False
     End Sub
 
     Private Sub CheckBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.Click
         WiimoteLib.GV.LedPatternMode = 2
-        CheckBox10.Checked() = False
-        CheckBox11.Checked() = False
-        CheckBox2.Checked() = True
-        CheckBox9.Checked() = False
+        CheckBox10.Checked = False
+        CheckBox11.Checked = False
+        CheckBox2.Checked = True
+        CheckBox9.Checked = False
     End Sub
 
     Private Sub CheckBox9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox9.Click
         WiimoteLib.GV.LedPatternMode = 3
-        CheckBox10.Checked() = False
-        CheckBox11.Checked() = False
-        CheckBox2.Checked() = False
-        CheckBox9.Checked() = True
+        CheckBox10.Checked = False
+        CheckBox11.Checked = False
+        CheckBox2.Checked = False
+        CheckBox9.Checked = True
     End Sub
 
     ''' <summary>
@@ -163,83 +163,83 @@ Public Class LED_Patterns
         ' Mode, Second, Scroll), while GV keeps the unmatched value.
         Select Case WiimoteLib.GV.LedMode
             Case 0
-                StandardMode.Checked() = True
-                ClockMode.Checked() = False
-                PatternMode.Checked() = False
+                StandardMode.Checked = True
+                ClockMode.Checked = False
+                PatternMode.Checked = False
             Case 1
-                StandardMode.Checked() = False
-                ClockMode.Checked() = True
-                PatternMode.Checked() = False
+                StandardMode.Checked = False
+                ClockMode.Checked = True
+                PatternMode.Checked = False
             Case 2
-                StandardMode.Checked() = False
-                ClockMode.Checked() = False
-                PatternMode.Checked() = True
+                StandardMode.Checked = False
+                ClockMode.Checked = False
+                PatternMode.Checked = True
         End Select
         Select Case WiimoteLib.GV.LedClockMode
             Case 0
-                CheckBox3.Checked() = True
-                CheckBox4.Checked() = False
-                CheckBox5.Checked() = False
-                CheckBox6.Checked() = False
-                CheckBox7.Checked() = False
-                CheckBox8.Checked() = False
+                CheckBox3.Checked = True
+                CheckBox4.Checked = False
+                CheckBox5.Checked = False
+                CheckBox6.Checked = False
+                CheckBox7.Checked = False
+                CheckBox8.Checked = False
             Case 1
-                CheckBox3.Checked() = False
-                CheckBox4.Checked() = True
-                CheckBox5.Checked() = False
-                CheckBox6.Checked() = False
-                CheckBox7.Checked() = False
-                CheckBox8.Checked() = False
+                CheckBox3.Checked = False
+                CheckBox4.Checked = True
+                CheckBox5.Checked = False
+                CheckBox6.Checked = False
+                CheckBox7.Checked = False
+                CheckBox8.Checked = False
             Case 2
-                CheckBox3.Checked() = False
-                CheckBox4.Checked() = False
-                CheckBox5.Checked() = True
-                CheckBox6.Checked() = False
-                CheckBox7.Checked() = False
-                CheckBox8.Checked() = False
+                CheckBox3.Checked = False
+                CheckBox4.Checked = False
+                CheckBox5.Checked = True
+                CheckBox6.Checked = False
+                CheckBox7.Checked = False
+                CheckBox8.Checked = False
             Case 3
-                CheckBox3.Checked() = False
-                CheckBox4.Checked() = False
-                CheckBox5.Checked() = False
-                CheckBox6.Checked() = True
-                CheckBox7.Checked() = False
-                CheckBox8.Checked() = False
+                CheckBox3.Checked = False
+                CheckBox4.Checked = False
+                CheckBox5.Checked = False
+                CheckBox6.Checked = True
+                CheckBox7.Checked = False
+                CheckBox8.Checked = False
             Case 4
-                CheckBox3.Checked() = False
-                CheckBox4.Checked() = False
-                CheckBox5.Checked() = False
-                CheckBox6.Checked() = False
-                CheckBox7.Checked() = True
-                CheckBox8.Checked() = False
+                CheckBox3.Checked = False
+                CheckBox4.Checked = False
+                CheckBox5.Checked = False
+                CheckBox6.Checked = False
+                CheckBox7.Checked = True
+                CheckBox8.Checked = False
             Case 5
-                CheckBox3.Checked() = False
-                CheckBox4.Checked() = False
-                CheckBox5.Checked() = False
-                CheckBox6.Checked() = False
-                CheckBox7.Checked() = False
-                CheckBox8.Checked() = True
+                CheckBox3.Checked = False
+                CheckBox4.Checked = False
+                CheckBox5.Checked = False
+                CheckBox6.Checked = False
+                CheckBox7.Checked = False
+                CheckBox8.Checked = True
         End Select
         Select Case WiimoteLib.GV.LedPatternMode
             Case 0
-                CheckBox10.Checked() = True
-                CheckBox11.Checked() = False
-                CheckBox2.Checked() = False
-                CheckBox9.Checked() = False
+                CheckBox10.Checked = True
+                CheckBox11.Checked = False
+                CheckBox2.Checked = False
+                CheckBox9.Checked = False
             Case 1
-                CheckBox10.Checked() = False
-                CheckBox11.Checked() = True
-                CheckBox2.Checked() = False
-                CheckBox9.Checked() = False
+                CheckBox10.Checked = False
+                CheckBox11.Checked = True
+                CheckBox2.Checked = False
+                CheckBox9.Checked = False
             Case 2
-                CheckBox10.Checked() = False
-                CheckBox11.Checked() = False
-                CheckBox2.Checked() = True
-                CheckBox9.Checked() = False
+                CheckBox10.Checked = False
+                CheckBox11.Checked = False
+                CheckBox2.Checked = True
+                CheckBox9.Checked = False
             Case 3
-                CheckBox10.Checked() = False
-                CheckBox11.Checked() = False
-                CheckBox2.Checked() = False
-                CheckBox9.Checked() = True
+                CheckBox10.Checked = False
+                CheckBox11.Checked = False
+                CheckBox2.Checked = False
+                CheckBox9.Checked = True
         End Select
     End Sub
 
