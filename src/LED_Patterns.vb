@@ -248,6 +248,6 @@ Public Class LED_Patterns
         Label4.Text = TrackBar2.Value.ToString()
     End Sub
     Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
-        WiimoteLib.GV.Clock_12_HR = CType(CheckBox1.Checked, Boolean)
+        WiimoteLib.GV.Clock_12_HR = CheckBox1.Checked
     End Sub
 End Class
