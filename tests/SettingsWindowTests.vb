@@ -1,5 +1,5 @@
 ''' <summary>
-''' The settings windows, opened from the panel as the user opens them: jobs 9 to 14.
+''' The settings windows, opened from the panel as the user opens them.
 ''' </summary>
 Public Class SettingsWindowTests
     Inherits UiTest

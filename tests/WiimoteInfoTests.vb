@@ -1,5 +1,5 @@
 ''' <summary>
-''' The main window and the controller panel: jobs 1 to 8.
+''' The main window and its controller panel: live state, outputs, save and load.
 ''' </summary>
 Public Class WiimoteInfoTests
     Inherits UiTest
